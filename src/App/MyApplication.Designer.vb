@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 Imports xSkyBox
-Namespace App
+Namespace My
     Partial Friend Class MyApplication
         Inherits Global.Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase
 
