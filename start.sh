@@ -4,4 +4,4 @@ set -euo pipefail
 cd "$(dirname "$0")"
 source ./env.sh
 dotnet build src/App.vbproj -nologo -v q
-run_x mono src/bin/Debug/net48/xSkyBox.exe
+run_mono src/bin/Debug/net48/xSkyBox.exe

@@ -739,7 +739,7 @@ Public Class FRM_Main
         Dim SkyBox_Name As String = TXT_SkyBox_Name.Text
 
         'Set the Paths of the Output Database.
-        Dim Output_Path As String = TXT_SkyBox_Output.Text + "\"
+        Dim Output_Path As String = TXT_SkyBox_Output.Text + Path.DirectorySeparatorChar
 
         ' These paths have no extension; Options.Label is appended at each Write, so the names
         ' match the ones set in Create_SkyBox.
