@@ -1,0 +1,128 @@
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+Imports ImageMagick
+Imports xSkyBox
+
+Public Class FRM_MainTests
+
+    <Fact>
+    Public Sub Start_makes_FRM_Main_the_main_form_at_761_by_325()
+        Dim mainForm As Form = Nothing, shown As Form = Nothing, size As Size
+        Ui.Drive(Sub() My.MyApplication.Main(New String() {}),
+                 Sub(f)
+                     shown = f
+                     mainForm = My.MyProject.Application.ApplicationContext.MainForm
+                     size = f.Size
+                     f.Close()
+                 End Sub)
+        Assert.Same(shown, mainForm)
+        Assert.Equal(New Size(761, 325), size)
+    End Sub
+
+    <Fact>
+    Public Sub Choosing_the_face_folder_previews_each_face_and_enables_the_output_row()
+        Dim folder = Ui.FaceFolder()
+        Ui.Drive(Sub(f)
+                     Ui.ChooseFaces(f, folder)
+                     Dim previews = {f.PB_Front, f.PB_Left, f.PB_Back, f.PB_Down, f.PB_Right, f.PB_Up}
+                     Dim sizes = {f.LBL_Front_Size, f.LBL_Left_Size, f.LBL_Back_Size, f.LBL_Down_Size, f.LBL_Right_Size, f.LBL_Up_Size}
+                     Dim statuses = {f.PB_Front_Status, f.PB_Left_Status, f.PB_Back_Status, f.PB_Down_Status, f.PB_Right_Status, f.PB_Up_Status}
+                     Dim slots = {Global.Configuration.Options.DirectoryPath, Global.Configuration.Options.FileNamePattern,
+                                  Global.Configuration.Options.Prefix, Global.Configuration.Options.Suffix,
+                                  Global.Configuration.Options.Separator, Global.Configuration.Options.Extension}
+                     Dim ok = ProjectResources.ProjectResources2.OkImage.GetPixel(0, 0)
+                     For i = 0 To 5
+                         Dim expected = Ui.FaceSize(i)
+                         Assert.Equal(expected, previews(i).Image.Size)
+                         Assert.Equal(expected.Width & " x " & expected.Height, sizes(i).Text)
+                         Assert.Equal(ok, DirectCast(statuses(i).Image, Bitmap).GetPixel(0, 0))
+                         Assert.Equal(Path.Combine(folder, Ui.Faces(i) & ".jpeg"), slots(i))
+                     Next
+                     Assert.Equal(folder, f.TXT_Qbit_Directory.Text)
+                     Assert.False(f.TXT_Qbit_Directory.Enabled)
+                     Assert.True(f.TXT_SkyBox_Output.Enabled AndAlso f.BTN_SkyBox_Output.Enabled)
+                     Assert.Equal(New Size(1290, 926), f.Size)
+                     f.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_face_folder_that_is_empty_holds_another_file_or_has_a_four_character_path_is_refused()
+        Dim driver = Ui.Drive(Sub(f)
+                                  For Each folder In {Ui.NewFolder(), Ui.NewFolder("Front.jpeg"), "/tmp"}
+                                      Ui.ChooseFaces(f, folder)
+                                      Assert.False(f.TXT_SkyBox_Output.Enabled OrElse f.BTN_SkyBox_Output.Enabled)
+                                  Next
+                                  f.Close()
+                              End Sub)
+        Assert.Equal({"Spacial Shot", "Spacial Shot", "Error"}, driver.Captions)
+    End Sub
+
+    <Fact>
+    Public Sub The_output_folder_is_taken_only_when_empty_but_for_a_spec_file()
+        Dim empty = Ui.NewFolder(), specOnly = Ui.NewFolder("SkyBox.qbXSkyBox")
+        Dim driver = Ui.Drive(Sub(f)
+                                  Ui.ChooseFaces(f, Ui.FaceFolder())
+                                  Ui.ChooseOutput(f, Ui.NewFolder(".old"))
+                                  Assert.False(f.TXT_SkyBox_Name.Enabled OrElse f.BTN_Create_SkyBox.Enabled)
+                                  Ui.ChooseOutput(f, empty)
+                                  Assert.Equal(empty, f.TXT_SkyBox_Output.Text)
+                                  Assert.True(f.TXT_SkyBox_Name.Enabled AndAlso f.BTN_Create_SkyBox.Enabled)
+                                  Ui.ChooseOutput(f, specOnly)
+                                  Assert.Equal(specOnly, f.TXT_SkyBox_Output.Text)
+                                  f.Close()
+                              End Sub)
+        Assert.Equal({"Restricted"}, driver.Captions)
+    End Sub
+
+    <Fact>
+    Public Sub Typing_a_dot_in_the_name_resets_it_to_SkyBox()
+        Dim name As String = Nothing
+        Dim driver = Ui.Drive(Sub(f)
+                                  f.TXT_SkyBox_Name.Text = "MySky"
+                                  GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
+                                      Invoke(f.TXT_SkyBox_Name, {New KeyPressEventArgs("."c)})
+                                  name = f.TXT_SkyBox_Name.Text
+                                  f.Close()
+                              End Sub)
+        Assert.Equal({"Notice"}, driver.Captions)
+        Assert.Equal("SkyBox", name)
+    End Sub
+
+    Private Shared Function Create(faces As String, output As String, cancel As Boolean) As Ui
+        Return Ui.Drive(Sub(f)
+                            Ui.ChooseFaces(f, faces)
+                            Ui.ChooseOutput(f, output)
+                            f.TXT_SkyBox_Name.Text = "MySky"
+                            f.BTN_Create_SkyBox.PerformClick()
+                            If cancel Then f.BTN_Cancel.PerformClick()
+                        End Sub)
+    End Function
+
+    <Fact>
+    Public Sub Create_writes_the_description_the_spec_and_the_six_converted_faces_in_the_output_folder()
+        Dim output = Ui.NewFolder()
+        Dim driver = Create(Ui.FaceFolder(), output, cancel:=False)
+        Assert.Equal({"(SkyBox) Operation Complete"}, driver.Captions)
+        Dim locations = Regex.Matches(File.ReadAllText(Path.Combine(output, "MySky.xhtml")), "Content-Location: '([^']*)'").
+            Cast(Of Match)().Select(Function(m) m.Groups(1).Value)
+        Assert.Equal({"MySky_Dn.jpeg", "MySky_Rt.jpeg", "MySky_Bd.jpeg", "MySky_Up.jpeg", "MySky_Lf.jpeg", "MySky_Fr.jpeg"}, locations)
+        Assert.StartsWith("QBIT FILE INFO: MySky.qbXSkyBox", File.ReadAllText(Path.Combine(output, "SkyBox.qbXSkyBox")))
+        Dim tags = {"Fr", "Lf", "Bd", "Dn", "Rt", "Up"}
+        For i = 0 To 5
+            Using converted As New MagickImage(Path.Combine(output, "MySky_" & tags(i) & ".jpeg"))
+                Assert.Equal(Ui.FaceSize(i), New Size(CInt(converted.Width), CInt(converted.Height)))
+            End Using
+        Next
+        Assert.Equal(8, Directory.GetFiles(output).Length)
+        Assert.Empty(Directory.GetFiles(Path.GetDirectoryName(output), "*MySky*"))
+    End Sub
+
+    <Fact>
+    Public Sub Cancel_right_after_Create_stops_after_the_face_in_progress()
+        Dim output = Ui.NewFolder()
+        Dim driver = Create(Ui.FaceFolder(), output, cancel:=True)
+        Assert.Equal({"Cancelled", "(SkyBox) Operation Cancelled"}, driver.Captions)
+        Assert.Equal({"MySky_Fr.jpeg"}, Directory.GetFiles(output, "*.jpeg").Select(AddressOf Path.GetFileName))
+    End Sub
+End Class
