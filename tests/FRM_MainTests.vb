@@ -89,20 +89,20 @@ Public Class FRM_MainTests
         Assert.Equal("SkyBox", name)
     End Sub
 
-    Private Shared Function Create(faces As String, output As String, cancel As Boolean) As Ui
+    Private Shared Function Create(output As String, Optional afterCreate As Action(Of FRM_Main) = Nothing) As Ui
         Return Ui.Drive(Sub(f)
-                            Ui.ChooseFaces(f, faces)
+                            Ui.ChooseFaces(f, Ui.FaceFolder())
                             Ui.ChooseOutput(f, output)
                             f.TXT_SkyBox_Name.Text = "MySky"
                             f.BTN_Create_SkyBox.PerformClick()
-                            If cancel Then f.BTN_Cancel.PerformClick()
+                            afterCreate?.Invoke(f)
                         End Sub)
     End Function
 
     <Fact>
     Public Sub Create_writes_the_description_the_spec_and_the_six_converted_faces_in_the_output_folder()
         Dim output = Ui.NewFolder()
-        Dim driver = Create(Ui.FaceFolder(), output, cancel:=False)
+        Dim driver = Create(output)
         Assert.Equal({"(SkyBox) Operation Complete"}, driver.Captions)
         Dim locations = Regex.Matches(File.ReadAllText(Path.Combine(output, "MySky.xhtml")), "Content-Location: '([^']*)'").
             Cast(Of Match)().Select(Function(m) m.Groups(1).Value)
@@ -121,8 +121,13 @@ Public Class FRM_MainTests
     <Fact>
     Public Sub Cancel_right_after_Create_stops_after_the_face_in_progress()
         Dim output = Ui.NewFolder()
-        Dim driver = Create(Ui.FaceFolder(), output, cancel:=True)
-        Assert.Equal({"Cancelled", "(SkyBox) Operation Cancelled"}, driver.Captions)
+        Dim workerCaption As String = Nothing
+        Dim driver = Create(output, Sub(f)
+                                        f.BTN_Cancel.PerformClick()
+                                        workerCaption = Ui.AnswerOtherThreadsMessage()
+                                    End Sub)
+        Assert.Equal("Cancelled", workerCaption)
+        Assert.Equal({"(SkyBox) Operation Cancelled"}, driver.Captions)
         Assert.Equal({"MySky_Fr.jpeg"}, Directory.GetFiles(output, "*.jpeg").Select(AddressOf Path.GetFileName))
     End Sub
 End Class

@@ -19,6 +19,10 @@ Friend Class Ui
     End Sub
 
     Public Shared Function Drive(messageLoop As Action, steps As Action(Of FRM_Main)) As Ui
+        ' libgdiplus is not thread-safe: earlier tests' forms and images are finalized now, not
+        ' on the finalizer thread while this form draws.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Dim driver As New Ui(steps)
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, AddressOf driver.Tick
@@ -34,7 +38,7 @@ Friend Class Ui
     End Function
 
     Private Sub Tick(sender As Object, e As EventArgs)
-        Dim forms = Application.OpenForms.Cast(Of Form)().ToArray()
+        Dim forms = OpenForms()
         Dim main = forms.OfType(Of FRM_Main)().FirstOrDefault()
         For Each dialog In forms.Where(Function(f) f IsNot main AndAlso f.Visible AndAlso Answered.Add(f))
             If dialog.GetType().Name.Contains("MessageBox") Then Captions.Add(dialog.Text)
@@ -64,6 +68,33 @@ Friend Class Ui
                                     End Sub))
     End Sub
 
+    ''' <summary>
+    ''' Waits for a message box that another thread shows, answers it with OK and returns its
+    ''' caption once it has closed. This thread draws nothing meanwhile: libgdiplus cannot lay out
+    ''' text on two threads at once.
+    ''' </summary>
+    Public Shared Function AnswerOtherThreadsMessage() As String
+        Dim clock = Stopwatch.StartNew()
+        Dim box As Form = Nothing
+        Do While box Is Nothing AndAlso clock.Elapsed.TotalSeconds < 60
+            Threading.Thread.Sleep(10)
+            box = OpenForms().FirstOrDefault(Function(f) f.InvokeRequired AndAlso f.Visible)
+        Loop
+        If box Is Nothing Then Return Nothing
+        Dim ok = FindOk(box)
+        box.BeginInvoke(New Action(AddressOf ok.PerformClick))
+        Do While OpenForms().Contains(box)
+            Threading.Thread.Sleep(10)
+        Loop
+        Return box.Text
+    End Function
+
+    Private Shared Function OpenForms() As Form()
+        SyncLock Application.OpenForms
+            Return Application.OpenForms.Cast(Of Form)().ToArray()
+        End SyncLock
+    End Function
+
     Private Shared Function FindOk(parent As Control) As Button
         For Each child As Control In parent.Controls
             If TypeOf child Is Button AndAlso child.Text = "OK" Then Return DirectCast(child, Button)
@@ -85,9 +116,9 @@ Friend Class Ui
 
     Public Shared ReadOnly Faces As String() = {"front", "left", "back", "down", "right", "up"}
 
-    ''' <summary>Each face has its own size, large enough that Cancel comes while Front converts.</summary>
+    ''' <summary>Each face has its own size; Front is large enough that Cancel comes while it converts.</summary>
     Public Shared Function FaceSize(i As Integer) As Size
-        Return New Size(400 + 4 * i, 300 + 2 * i)
+        Return If(i = 0, New Size(1200, 900), New Size(40 + 4 * i, 30 + 2 * i))
     End Function
 
     ''' <summary>A folder holding the six faces as JPEGs.</summary>
