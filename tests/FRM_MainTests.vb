@@ -63,7 +63,7 @@ Public Class FRM_MainTests
         Dim empty = Ui.NewFolder(), specOnly = Ui.NewFolder("SkyBox.qbXSkyBox")
         Dim driver = Ui.Drive(Sub(f)
                                   Ui.ChooseFaces(f, Ui.FaceFolder())
-                                  Ui.ChooseOutput(f, Ui.NewFolder(".old"))
+                                  Ui.ChooseOutput(f, Ui.NewFolder("MySky.xhtml"))
                                   Assert.False(f.TXT_SkyBox_Name.Enabled OrElse f.BTN_Create_SkyBox.Enabled)
                                   Ui.ChooseOutput(f, empty)
                                   Assert.Equal(empty, f.TXT_SkyBox_Output.Text)

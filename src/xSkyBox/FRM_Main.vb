@@ -230,7 +230,7 @@ Public Class FRM_Main
             ' Files this search finds, in the folder and its subfolders, block the choice. The one
             ' exception is names ending in ".qbXSkyBox", compared case-sensitively, so a folder
             ' holding only a spec file from an earlier run passes.
-            Dim Not_Empty = From file In Directory.EnumerateFiles(FBD_SkyBox_Output.SelectedPath, ".*", SearchOption.AllDirectories) Where Not file.EndsWith(".qbXSkyBox")
+            Dim Not_Empty = From file In Directory.EnumerateFiles(FBD_SkyBox_Output.SelectedPath, "*.*", SearchOption.AllDirectories) Where Not file.EndsWith(".qbXSkyBox")
 
             'Check to make certain their aren't any other files in the folder that may be used unintelegently.
             If Not_Empty.Count > 0 Then
