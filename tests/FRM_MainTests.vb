@@ -80,8 +80,9 @@ Public Class FRM_MainTests
         Dim name As String = Nothing
         Dim driver = Ui.Drive(Sub(f)
                                   f.TXT_SkyBox_Name.Text = "MySky"
-                                  GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
-                                      Invoke(f.TXT_SkyBox_Name, {New KeyPressEventArgs("."c)})
+                                  Dim typed = Message.Create(f.TXT_SkyBox_Name.Handle, &H102, New IntPtr(AscW("."c)), IntPtr.Zero)
+                                  GetType(TextBox).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).
+                                      Invoke(f.TXT_SkyBox_Name, {typed})
                                   name = f.TXT_SkyBox_Name.Text
                                   f.Close()
                               End Sub)

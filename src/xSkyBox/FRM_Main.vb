@@ -270,6 +270,9 @@ Public Class FRM_Main
 
             'Restore default value in textbox.
             TXT_SkyBox_Name.Text = "SkyBox"
+
+            'Keep the typed '.' out of the restored name.
+            e.Handled = True
         End If
 
     End Sub
