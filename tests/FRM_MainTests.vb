@@ -47,15 +47,20 @@ Public Class FRM_MainTests
     End Sub
 
     <Fact>
-    Public Sub A_face_folder_that_is_empty_holds_another_file_or_has_a_four_character_path_is_refused()
+    Public Sub A_face_folder_that_is_empty_lacks_a_face_or_holds_another_file_is_refused()
+        Dim frontOnly = Ui.FaceFolder(), withNotes = Ui.FaceFolder()
+        For Each face In Ui.Faces.Skip(1)
+            File.Delete(Path.Combine(frontOnly, face & ".jpeg"))
+        Next
+        File.WriteAllText(Path.Combine(withNotes, "notes.txt"), "")
         Dim driver = Ui.Drive(Sub(f)
-                                  For Each folder In {Ui.NewFolder(), Ui.NewFolder("Front.jpeg"), "/tmp"}
+                                  For Each folder In {Ui.NewFolder(), frontOnly, withNotes}
                                       Ui.ChooseFaces(f, folder)
                                       Assert.False(f.TXT_SkyBox_Output.Enabled OrElse f.BTN_SkyBox_Output.Enabled)
                                   Next
                                   f.Close()
                               End Sub)
-        Assert.Equal({"Spacial Shot", "Spacial Shot", "Error"}, driver.Captions)
+        Assert.Equal({"Spacial Shot", "Spacial Shot", "Spacial Shot"}, driver.Captions)
     End Sub
 
     <Fact>

@@ -42,10 +42,9 @@ Public Class FRM_Main
             Dim Qbit_Directory As String = FBD_Qbit_Output.SelectedPath
 
             'Check if anything is there to analyze.
-            If Qbit_Directory.Length = 4 Then
+            If Qbit_Directory.Length = 0 Then
 
-                ' A selected path of exactly four characters is refused here, before the folder is
-                ' read.
+                ' An empty selected path is refused here, before the folder is read.
                 MsgBox("Nothing was selected. Please select a Qbit folder command output directory.", MsgBoxStyle.Exclamation, "Error")
                 Exit Sub
             End If
@@ -54,10 +53,10 @@ Public Class FRM_Main
             ' nor rejected.
             Dim Files() As String = Directory.GetFiles(Qbit_Directory, "*.*", SearchOption.TopDirectoryOnly)
 
-            'Determine if any files were selected for pre-sanitation.
-            If Files.Length < 1 Then
+            'Determine if the six faces can all be there for pre-sanitation.
+            If Files.Length < 6 Then
 
-                'No files selected.
+                'Too few files selected.
                 MsgBox("You did not select a directory holding JPG files. Please select a valid Qbit command output directory.", MsgBoxStyle.OkOnly, "Spacial Shot")
 
                 'Enable ability to type output directory for Qbit Command Output.
@@ -87,15 +86,15 @@ Public Class FRM_Main
 
                 ' Every file in the folder must be named as one of the six faces. The first other
                 ' file stops the whole selection, even after earlier faces were previewed and
-                ' stored. Reaching the end of the loop means every file matched; a face with no
-                ' file leaves its Options slot as it was.
+                ' stored. Reaching the end of the loop means every file matched, so with at least
+                ' six files each face filled its Options slot.
                 For Each FilePath As String In Files
                     'Get File Name w/o Directory Combonent.
-                    File_Name = New FileInfo(FilePath).Name
+                    File_Name = New FileInfo(FilePath).Name.ToLower
 
                     'Sort through all files and validate under different policies.
                     If File_Name = "Front.jpeg".ToLower Then
-                        ' The literal is lowered, so the name is compared against "front.jpeg";
+                        ' Name and literal are both lowered, so "Front.jpeg" and "front.jpeg" match;
                         ' the other five faces work the same way. Image.FromFile keeps the file
                         ' open for as long as the preview holds the image.
                         PB_Front.Image = Image.FromFile(FilePath)
