@@ -122,6 +122,8 @@ Public Class FRM_MainTests
         Next
         Assert.Equal(8, Directory.GetFiles(output).Length)
         Assert.Empty(Directory.GetFiles(Path.GetDirectoryName(output), "*MySky*"))
+        Dim missingUp = Create(Ui.NewFolder(), Sub(f) File.Delete(Path.Combine(f.TXT_Qbit_Directory.Text, "up.jpeg")))
+        Assert.Equal({"(SkyBox) Operation Failed"}, missingUp.Captions)
     End Sub
 
     <Fact>

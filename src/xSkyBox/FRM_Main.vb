@@ -886,8 +886,8 @@ Public Class FRM_Main
     End Sub
 
     ''' <summary>
-    ''' An exception in BGW_Analyze arrives here in e.Error with e.Cancelled False, so it takes the
-    ''' completion branch. Both branches end by closing the form, so the inputs are not offered
+    ''' An exception in BGW_Analyze arrives here in e.Error with e.Cancelled False and is reported
+    ''' as a failure. All branches end by closing the form, so the inputs are not offered
     ''' again after a run.
     ''' </summary>
     Private Sub BGW_Completed(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGW.RunWorkerCompleted
@@ -919,6 +919,10 @@ Public Class FRM_Main
             'Make the user believe they closed the operation one way or another and return the form to it's original state.
             Me.Text = "X3DSkyBox"
             LBL_PleaseWait.Visible = False
+        ElseIf e.Error IsNot Nothing Then
+
+            'Report the failure instead of a completion; the faces written before it stay.
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "(SkyBox) Operation Failed")
         Else
 
             ' Set to 100 directly because six steps of 10 from 30 stop at 90.
