@@ -129,13 +129,8 @@ Public Class FRM_MainTests
     <Fact>
     Public Sub Cancel_right_after_Create_stops_after_the_face_in_progress()
         Dim output = Ui.NewFolder()
-        Dim workerCaption As String = Nothing
-        Dim driver = Create(output, Sub(f)
-                                        f.BTN_Cancel.PerformClick()
-                                        workerCaption = Ui.AnswerOtherThreadsMessage()
-                                    End Sub)
-        Assert.Equal("Cancelled", workerCaption)
-        Assert.Equal({"(SkyBox) Operation Cancelled"}, driver.Captions)
+        Dim driver = Create(output, Sub(f) f.BTN_Cancel.PerformClick())
+        Assert.Equal({"Cancelled", "(SkyBox) Operation Cancelled"}, driver.Captions)
         Assert.Equal({"MySky_Fr.jpeg"}, Directory.GetFiles(output, "*.jpeg").Select(AddressOf Path.GetFileName))
     End Sub
 End Class

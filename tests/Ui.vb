@@ -2,9 +2,9 @@ Imports System.Runtime.ExceptionServices
 Imports xSkyBox
 
 ''' <summary>
-''' Runs FRM_Main in a real message loop. A timer answers each modal dialog with its OK button
-''' (folder dialogs take the SelectedPath set before the click) and records each message box's
-''' caption; the test's steps run once the form has shown.
+''' Runs FRM_Main in a real message loop. A timer answers each modal dialog that the UI thread
+''' shows with its OK button (folder dialogs take the SelectedPath set before the click) and
+''' records each message box's caption; the test's steps run once the form has shown.
 ''' </summary>
 Friend Class Ui
     Public ReadOnly Captions As New List(Of String)
@@ -40,7 +40,7 @@ Friend Class Ui
     Private Sub Tick(sender As Object, e As EventArgs)
         Dim forms = OpenForms()
         Dim main = forms.OfType(Of FRM_Main)().FirstOrDefault()
-        For Each dialog In forms.Where(Function(f) f IsNot main AndAlso f.Visible AndAlso Answered.Add(f))
+        For Each dialog In forms.Where(Function(f) f IsNot main AndAlso f.Visible AndAlso Not f.InvokeRequired AndAlso Answered.Add(f))
             If dialog.GetType().Name.Contains("MessageBox") Then Captions.Add(dialog.Text)
             Dim ok = FindOk(dialog)
             ' Mono shows a folder dialog in the same form each time, so it can be answered again.
@@ -67,27 +67,6 @@ Friend Class Ui
                                         End Try
                                     End Sub))
     End Sub
-
-    ''' <summary>
-    ''' Waits for a message box that another thread shows, answers it with OK and returns its
-    ''' caption once it has closed. This thread draws nothing meanwhile: libgdiplus cannot lay out
-    ''' text on two threads at once.
-    ''' </summary>
-    Public Shared Function AnswerOtherThreadsMessage() As String
-        Dim clock = Stopwatch.StartNew()
-        Dim box As Form = Nothing
-        Do While box Is Nothing AndAlso clock.Elapsed.TotalSeconds < 60
-            Threading.Thread.Sleep(10)
-            box = OpenForms().FirstOrDefault(Function(f) f.InvokeRequired AndAlso f.Visible)
-        Loop
-        If box Is Nothing Then Return Nothing
-        Dim ok = FindOk(box)
-        box.BeginInvoke(New Action(AddressOf ok.PerformClick))
-        Do While OpenForms().Contains(box)
-            Threading.Thread.Sleep(10)
-        Loop
-        Return box.Text
-    End Function
 
     Private Shared Function OpenForms() As Form()
         SyncLock Application.OpenForms

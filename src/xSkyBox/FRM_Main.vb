@@ -721,27 +721,27 @@ Public Class FRM_Main
     End Sub
 
     ''' <summary>
-    ''' Called on the worker thread from BGW_Analyze after the named face was written. The name in
-    ''' the message is the last file produced, not one left out.
+    ''' Called on the worker thread from BGW_Analyze after the named face was written; the message
+    ''' shows on the UI thread. The name in the message is the last file produced, not one left out.
     ''' </summary>
     Public Sub Cancel_Create(ByVal item As String)
 
         'When Image cancelation is requested.
-        MsgBox("Cancelling . . . " & item & " . . .", MsgBoxStyle.OkOnly, "Cancelled")
+        Invoke(Sub() MsgBox("Cancelling . . . " & item & " . . .", MsgBoxStyle.OkOnly, "Cancelled"))
         BGW.Dispose()
     End Sub
     ''' <summary>
-    ''' Runs on the worker thread. The six faces are converted in the fixed order Fr, Lf, Bd, Dn,
-    ''' Rt, Up. Each face is read from the Options slot that Select_Qbit_Input filled for it, so
-    ''' that mapping and this order must change together.
+    ''' Runs on the worker thread, so controls are reached through Invoke. The six faces are
+    ''' converted in the fixed order Fr, Lf, Bd, Dn, Rt, Up. Each face is read from the Options slot
+    ''' that Select_Qbit_Input filled for it, so that mapping and this order must change together.
     ''' </summary>
     Private Sub BGW_Analyze(Sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGW.DoWork
 
         'Set the Names of the files.
-        Dim SkyBox_Name As String = TXT_SkyBox_Name.Text
+        Dim SkyBox_Name As String = Invoke(Function() TXT_SkyBox_Name.Text)
 
         'Set the Paths of the Output Database.
-        Dim Output_Path As String = TXT_SkyBox_Output.Text + Path.DirectorySeparatorChar
+        Dim Output_Path As String = Invoke(Function() TXT_SkyBox_Output.Text) + Path.DirectorySeparatorChar
 
         ' These paths have no extension; Options.Label is appended at each Write, so the names
         ' match the ones set in Create_SkyBox.
@@ -761,7 +761,7 @@ Public Class FRM_Main
         BGW.WorkerSupportsCancellation = True
         If BGW.CancellationPending = True Then
             e.Cancel = True
-            PBAR_Conversion.Value = 0
+            Invoke(Sub() PBAR_Conversion.Value = 0)
         End If
 
         ' Options.DirectoryPath holds the full path of the Front image here, not a folder. The
