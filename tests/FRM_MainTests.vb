@@ -27,9 +27,9 @@ Public Class FRM_MainTests
                      Dim previews = {f.PB_Front, f.PB_Left, f.PB_Back, f.PB_Down, f.PB_Right, f.PB_Up}
                      Dim sizes = {f.LBL_Front_Size, f.LBL_Left_Size, f.LBL_Back_Size, f.LBL_Down_Size, f.LBL_Right_Size, f.LBL_Up_Size}
                      Dim statuses = {f.PB_Front_Status, f.PB_Left_Status, f.PB_Back_Status, f.PB_Down_Status, f.PB_Right_Status, f.PB_Up_Status}
-                     Dim slots = {Global.Configuration.Options.DirectoryPath, Global.Configuration.Options.FileNamePattern,
-                                  Global.Configuration.Options.Prefix, Global.Configuration.Options.Suffix,
-                                  Global.Configuration.Options.Separator, Global.Configuration.Options.Extension}
+                     Dim slots = {Global.Configuration.Options.FrontFacePath, Global.Configuration.Options.LeftFacePath,
+                                  Global.Configuration.Options.BackFacePath, Global.Configuration.Options.DownFacePath,
+                                  Global.Configuration.Options.RightFacePath, Global.Configuration.Options.UpFacePath}
                      Dim ok = ProjectResources.ProjectResources2.OkImage.GetPixel(0, 0)
                      For i = 0 To 5
                          Dim expected = Ui.FaceSize(i)

@@ -5,23 +5,23 @@ Namespace Configuration
 ''' Module fields are shared application-wide; every string starts as Nothing until assigned.
 ''' </summary>
 Module Options
-    Public DirectoryPath As String
-    Public FileNamePattern As String
-    Public Prefix As String
-    Public Suffix As String
-    Public Separator As String
-    Public Extension As String
+    Public FrontFacePath As String
+    Public LeftFacePath As String
+    Public BackFacePath As String
+    Public DownFacePath As String
+    Public RightFacePath As String
+    Public UpFacePath As String
     ''' <summary>
     ''' Both enums start at their zero value until set.
     ''' </summary>
     Public OutputFormat As MagickFormat
     Public Compression As CompressionMethod
-    Public Label As String
-    Public Title As String
-    Public Description As String
-    Public Comment As String
-    Public Author As String
-    Public Tag As String
-    Public Keyword As String
+    Public OutputExtension As String
+    Public FrontOutputName As String
+    Public LeftOutputName As String
+    Public BackOutputName As String
+    Public DownOutputName As String
+    Public RightOutputName As String
+    Public UpOutputName As String
 End Module
 End Namespace

@@ -105,7 +105,7 @@ Public Class FRM_Main
                         LBL_Front_Size.Text = PB_Front.Image.Width.ToString & " x " & PB_Front.Image.Height.ToString
 
                         'Set SkyBox Direction
-                        Options.DirectoryPath = FilePath
+                        Options.FrontFacePath = FilePath
 
                     ElseIf File_Name = "Left.jpeg".ToLower Then
                         PB_Left.Image = Image.FromFile(FilePath)
@@ -116,7 +116,7 @@ Public Class FRM_Main
                         LBL_Left_Size.Text = PB_Left.Image.Width.ToString & " x " & PB_Left.Image.Height.ToString
 
                         'Set SkyBox Direction
-                        Options.FileNamePattern = FilePath
+                        Options.LeftFacePath = FilePath
 
                     ElseIf File_Name = "Back.jpeg".ToLower Then
                         PB_Back.Image = Image.FromFile(FilePath)
@@ -127,7 +127,7 @@ Public Class FRM_Main
                         LBL_Back_Size.Text = PB_Back.Image.Width.ToString & " x " & PB_Back.Image.Height.ToString
 
                         'Set SkyBox Direction
-                        Options.Prefix = FilePath
+                        Options.BackFacePath = FilePath
 
                     ElseIf File_Name = "Down.jpeg".ToLower Then
                         PB_Down.Image = Image.FromFile(FilePath)
@@ -138,7 +138,7 @@ Public Class FRM_Main
                         LBL_Down_Size.Text = PB_Down.Image.Width.ToString & " x " & PB_Down.Image.Height.ToString
 
                         'Set SkyBox Direction
-                        Options.Suffix = FilePath
+                        Options.DownFacePath = FilePath
 
                     ElseIf File_Name = "Right.jpeg".ToLower Then
                         PB_Right.Image = Image.FromFile(FilePath)
@@ -149,7 +149,7 @@ Public Class FRM_Main
                         LBL_Right_Size.Text = PB_Right.Image.Width.ToString & " x " & PB_Right.Image.Height.ToString
 
                         'Set SkyBox Direction
-                        Options.Separator = FilePath
+                        Options.RightFacePath = FilePath
 
                     ElseIf File_Name = "Up.jpeg".ToLower Then
                         PB_Up.Image = Image.FromFile(FilePath)
@@ -160,7 +160,7 @@ Public Class FRM_Main
                         LBL_Up_Size.Text = PB_Up.Image.Width.ToString & " x " & PB_Up.Image.Height.ToString
 
                         'Set SkyBox Direction
-                        Options.Extension = FilePath
+                        Options.UpFacePath = FilePath
                     Else
 
                         'If anything else not defined in above [If-Statement] then give a negative report; one of I/O did not meet policy.
@@ -285,15 +285,15 @@ Public Class FRM_Main
         'Set the Variables.
         Dim SkyBox_Name As String = TXT_SkyBox_Name.Text
 
-        ' Label must be set first because the six names below concatenate it, e.g. "SkyBox" gives
-        ' Title "SkyBox_Fr.jpeg" and Keyword "SkyBox_Up.jpeg".
-        Options.Label = ".jpeg"
-        Options.Title = SkyBox_Name + "_Fr" + Options.Label
-        Options.Description = SkyBox_Name + "_Lf" + Options.Label
-        Options.Comment = SkyBox_Name + "_Bd" + Options.Label
-        Options.Author = SkyBox_Name + "_Dn" + Options.Label
-        Options.Tag = SkyBox_Name + "_Rt" + Options.Label
-        Options.Keyword = SkyBox_Name + "_Up" + Options.Label
+        ' OutputExtension must be set first because the six names below concatenate it, e.g.
+        ' "SkyBox" gives FrontOutputName "SkyBox_Fr.jpeg" and UpOutputName "SkyBox_Up.jpeg".
+        Options.OutputExtension = ".jpeg"
+        Options.FrontOutputName = SkyBox_Name + "_Fr" + Options.OutputExtension
+        Options.LeftOutputName = SkyBox_Name + "_Lf" + Options.OutputExtension
+        Options.BackOutputName = SkyBox_Name + "_Bd" + Options.OutputExtension
+        Options.DownOutputName = SkyBox_Name + "_Dn" + Options.OutputExtension
+        Options.RightOutputName = SkyBox_Name + "_Rt" + Options.OutputExtension
+        Options.UpOutputName = SkyBox_Name + "_Up" + Options.OutputExtension
 
         'Make sure all Progress-Bar Components are Visible.
         PBAR_Conversion.Visible = True
@@ -344,7 +344,7 @@ Public Class FRM_Main
         ' The six Content-Location entries name the output files in the order Dn, Rt, Bd, Up, Lf,
         ' Fr. Each is followed by the Preface of the same face, so keep each Options field paired
         ' with its Preface.
-        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.Author & "'"
+        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.DownOutputName & "'"
         TXT_X_File.Text = TXT_X_File.Text & "QBit Address: ..."
         TXT_X_File.Text = TXT_X_File.Text & "Modified: '%%DATE%%'"
         TXT_X_File.Text = TXT_X_File.Text & "Preface: Down"
@@ -353,7 +353,7 @@ Public Class FRM_Main
         TXT_X_File.Text = TXT_X_File.Text & "Type: X3DSkyBox/SkyBox"
         TXT_X_File.Text = TXT_X_File.Text & "Content-generator: RealBasic v2008r4"
         TXT_X_File.Text = TXT_X_File.Text & "Application: ..."
-        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.Tag & "'"
+        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.RightOutputName & "'"
         TXT_X_File.Text = TXT_X_File.Text & "QBit Address: ..."
         TXT_X_File.Text = TXT_X_File.Text & "Modified: '%%DATE%%'"
         TXT_X_File.Text = TXT_X_File.Text & "Preface: Right"
@@ -362,7 +362,7 @@ Public Class FRM_Main
         TXT_X_File.Text = TXT_X_File.Text & "Type: X3DSkyBox/SkyBox"
         TXT_X_File.Text = TXT_X_File.Text & "Content-generator: RealBasic v2008r4"
         TXT_X_File.Text = TXT_X_File.Text & "Application: ..."
-        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.Comment & "'"
+        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.BackOutputName & "'"
         TXT_X_File.Text = TXT_X_File.Text & "QBit Address: ..."
         TXT_X_File.Text = TXT_X_File.Text & "Modified: '%%DATE%%'"
         TXT_X_File.Text = TXT_X_File.Text & "Preface: Back"
@@ -371,7 +371,7 @@ Public Class FRM_Main
         TXT_X_File.Text = TXT_X_File.Text & "Type: X3DSkyBox/SkyBox"
         TXT_X_File.Text = TXT_X_File.Text & "Content-generator: RealBasic v2008r4"
         TXT_X_File.Text = TXT_X_File.Text & "Application: ..."
-        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.Keyword & "'"
+        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.UpOutputName & "'"
         TXT_X_File.Text = TXT_X_File.Text & "QBit Address: ..."
         TXT_X_File.Text = TXT_X_File.Text & "Modified: '%%DATE%%'"
         TXT_X_File.Text = TXT_X_File.Text & "Preface: Up"
@@ -380,7 +380,7 @@ Public Class FRM_Main
         TXT_X_File.Text = TXT_X_File.Text & "Type: X3DSkyBox/SkyBox"
         TXT_X_File.Text = TXT_X_File.Text & "Content-generator: RealBasic v2008r4"
         TXT_X_File.Text = TXT_X_File.Text & "Application: ..."
-        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.Description & "'"
+        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.LeftOutputName & "'"
         TXT_X_File.Text = TXT_X_File.Text & "QBit Address: ..."
         TXT_X_File.Text = TXT_X_File.Text & "Modified: '%%DATE%%'"
         TXT_X_File.Text = TXT_X_File.Text & "Preface: Left"
@@ -389,7 +389,7 @@ Public Class FRM_Main
         TXT_X_File.Text = TXT_X_File.Text & "Type: X3DSkyBox/SkyBox"
         TXT_X_File.Text = TXT_X_File.Text & "Content-generator: RealBasic v2008r4"
         TXT_X_File.Text = TXT_X_File.Text & "Application: ..."
-        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.Title & "'"
+        TXT_X_File.Text = TXT_X_File.Text & "Content-Location: '" & Options.FrontOutputName & "'"
         TXT_X_File.Text = TXT_X_File.Text & "QBit Address: ..."
         TXT_X_File.Text = TXT_X_File.Text & "Modified: '%%DATE%%'"
         TXT_X_File.Text = TXT_X_File.Text & "Preface: Front"
@@ -743,8 +743,8 @@ Public Class FRM_Main
         'Set the Paths of the Output Database.
         Dim Output_Path As String = Invoke(Function() TXT_SkyBox_Output.Text) + Path.DirectorySeparatorChar
 
-        ' These paths have no extension; Options.Label is appended at each Write, so the names
-        ' match the ones set in Create_SkyBox.
+        ' These paths have no extension; Options.OutputExtension is appended at each Write, so the
+        ' names match the ones set in Create_SkyBox.
         Dim str_Path_01 As String = Output_Path + SkyBox_Name + "_Fr"
         Dim str_Path_02 As String = Output_Path + SkyBox_Name + "_Lf"
         Dim str_Path_03 As String = Output_Path + SkyBox_Name + "_Bd"
@@ -764,15 +764,14 @@ Public Class FRM_Main
             Invoke(Sub() PBAR_Conversion.Value = 0)
         End If
 
-        ' Options.DirectoryPath holds the full path of the Front image here, not a folder. The
-        ' other five faces use FileNamePattern, Prefix, Suffix, Separator and Extension the same
-        ' way.
-        Using Img_Fr = New MagickImage(Options.DirectoryPath)
+        ' Options.FrontFacePath holds the full path of the Front image. The other five faces use
+        ' their own FacePath field the same way.
+        Using Img_Fr = New MagickImage(Options.FrontFacePath)
             Img_Fr.Format = Options.OutputFormat
-            ' The output path is the folder, the typed name, the face tag and Options.Label, e.g.
-            ' "C:\Out" and "SkyBox" give "C:\Out\SkyBox_Fr.jpeg". The file is complete before the
-            ' cancel check below, so a cancelled run leaves every face written so far on disk.
-            Img_Fr.Write(str_Path_01 + Options.Label)
+            ' The output path is the folder, the typed name, the face tag and Options.OutputExtension,
+            ' e.g. "C:\Out" and "SkyBox" give "C:\Out\SkyBox_Fr.jpeg". The file is complete before
+            ' the cancel check below, so a cancelled run leaves every face written so far on disk.
+            Img_Fr.Write(str_Path_01 + Options.OutputExtension)
             ' BGW_Progress_Changed reads neither argument and adds 10 to the bar per call, so each
             ' face counts the same.
             BGW.ReportProgress(267, 16)
@@ -781,61 +780,61 @@ Public Class FRM_Main
             If BGW.CancellationPending Then
                 e.Cancel = True
                 ' Exit Sub inside the Using still disposes Img_Fr before leaving.
-                Cancel_Create(SkyBox_Name + "_Fr" + Options.Label)
+                Cancel_Create(SkyBox_Name + "_Fr" + Options.OutputExtension)
                 Exit Sub
             End If
         End Using
-        Using Img_Lf = New MagickImage(Options.FileNamePattern)
+        Using Img_Lf = New MagickImage(Options.LeftFacePath)
             Img_Lf.Format = Options.OutputFormat
-            Img_Lf.Write(str_Path_02 + Options.Label)
+            Img_Lf.Write(str_Path_02 + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
             If BGW.CancellationPending Then
                 e.Cancel = True
-                Cancel_Create(SkyBox_Name + "_Lf" + Options.Label)
+                Cancel_Create(SkyBox_Name + "_Lf" + Options.OutputExtension)
                 Exit Sub
             End If
         End Using
-        Using Img_Bd = New MagickImage(Options.Prefix)
+        Using Img_Bd = New MagickImage(Options.BackFacePath)
             Img_Bd.Format = Options.OutputFormat
-            Img_Bd.Write(str_Path_03 + Options.Label)
+            Img_Bd.Write(str_Path_03 + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
             If BGW.CancellationPending Then
                 e.Cancel = True
-                Cancel_Create(SkyBox_Name + "_Bd" + Options.Label)
+                Cancel_Create(SkyBox_Name + "_Bd" + Options.OutputExtension)
                 Exit Sub
             End If
         End Using
-        Using Img_Dn = New MagickImage(Options.Suffix)
+        Using Img_Dn = New MagickImage(Options.DownFacePath)
             Img_Dn.Format = Options.OutputFormat
-            Img_Dn.Write(str_Path_04 + Options.Label)
+            Img_Dn.Write(str_Path_04 + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
             If BGW.CancellationPending Then
                 e.Cancel = True
-                Cancel_Create(SkyBox_Name + "_Dn" + Options.Label)
+                Cancel_Create(SkyBox_Name + "_Dn" + Options.OutputExtension)
                 Exit Sub
             End If
         End Using
-        Using Img_Rt = New MagickImage(Options.Separator)
+        Using Img_Rt = New MagickImage(Options.RightFacePath)
             Img_Rt.Format = Options.OutputFormat
-            Img_Rt.Write(str_Path_05 + Options.Label)
+            Img_Rt.Write(str_Path_05 + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
             If BGW.CancellationPending Then
                 e.Cancel = True
-                Cancel_Create(SkyBox_Name + "_Rt" + Options.Label)
+                Cancel_Create(SkyBox_Name + "_Rt" + Options.OutputExtension)
                 Exit Sub
             End If
         End Using
-        Using Img_Up = New MagickImage(Options.Extension)
+        Using Img_Up = New MagickImage(Options.UpFacePath)
             Img_Up.Format = Options.OutputFormat
-            Img_Up.Write(str_Path_06 + Options.Label)
+            Img_Up.Write(str_Path_06 + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
@@ -843,7 +842,7 @@ Public Class FRM_Main
                 e.Cancel = True
                 ' This is the last face, so no Exit Sub is needed; e.Cancel still marks the run as
                 ' cancelled for BGW_Completed.
-                Cancel_Create(SkyBox_Name + "_Up" + Options.Label)
+                Cancel_Create(SkyBox_Name + "_Up" + Options.OutputExtension)
             End If
         End Using
 
