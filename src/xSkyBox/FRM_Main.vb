@@ -753,7 +753,7 @@ Public Class FRM_Main
         Dim str_Path_06 As String = Output_Path + SkyBox_Name + "_Up"
 
         'Imagemagick needs to know the output format.
-        Options.OutputFormat = CType(182, MagickFormat)
+        Options.OutputFormat = MagickFormat.Pfm
 
         'Imagemagick needs to know what process of compression you wish to use.
         Options.Compression = CompressionMethod.DXT1
