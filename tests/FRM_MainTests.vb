@@ -30,7 +30,7 @@ Public Class FRM_MainTests
                      Dim slots = {Global.Configuration.Options.FrontFacePath, Global.Configuration.Options.LeftFacePath,
                                   Global.Configuration.Options.BackFacePath, Global.Configuration.Options.DownFacePath,
                                   Global.Configuration.Options.RightFacePath, Global.Configuration.Options.UpFacePath}
-                     Dim ok = ProjectResources.ProjectResources2.OkImage.GetPixel(0, 0)
+                     Dim ok = ProjectResources.Resources.OkImage.GetPixel(0, 0)
                      For i = 0 To 5
                          Dim expected = Ui.FaceSize(i)
                          Assert.Equal(expected, previews(i).Image.Size)

@@ -220,7 +220,7 @@ Partial Class FRM_Main
         '
         'PB_Bar_Down
         '
-        Me.PB_Bar_Down.Image = Global.ProjectResources.ProjectResources2.BarImage
+        Me.PB_Bar_Down.Image = Global.ProjectResources.Resources.BarImage
         Me.PB_Bar_Down.Location = New System.Drawing.Point(290, 802)
         Me.PB_Bar_Down.Name = "PB_Bar_Down"
         Me.PB_Bar_Down.Size = New System.Drawing.Size(200, 4)
@@ -230,7 +230,7 @@ Partial Class FRM_Main
         '
         'PB_Bar_Back
         '
-        Me.PB_Bar_Back.Image = Global.ProjectResources.ProjectResources2.BarImage
+        Me.PB_Bar_Back.Image = Global.ProjectResources.Resources.BarImage
         Me.PB_Bar_Back.Location = New System.Drawing.Point(41, 802)
         Me.PB_Bar_Back.Name = "PB_Bar_Back"
         Me.PB_Bar_Back.Size = New System.Drawing.Size(200, 4)
@@ -240,7 +240,7 @@ Partial Class FRM_Main
         '
         'PB_Bar_Up
         '
-        Me.PB_Bar_Up.Image = Global.ProjectResources.ProjectResources2.BarImage
+        Me.PB_Bar_Up.Image = Global.ProjectResources.Resources.BarImage
         Me.PB_Bar_Up.Location = New System.Drawing.Point(290, 503)
         Me.PB_Bar_Up.Name = "PB_Bar_Up"
         Me.PB_Bar_Up.Size = New System.Drawing.Size(200, 4)
@@ -250,7 +250,7 @@ Partial Class FRM_Main
         '
         'PB_Bar_Right
         '
-        Me.PB_Bar_Right.Image = Global.ProjectResources.ProjectResources2.BarImage
+        Me.PB_Bar_Right.Image = Global.ProjectResources.Resources.BarImage
         Me.PB_Bar_Right.Location = New System.Drawing.Point(41, 503)
         Me.PB_Bar_Right.Name = "PB_Bar_Right"
         Me.PB_Bar_Right.Size = New System.Drawing.Size(200, 4)
@@ -260,7 +260,7 @@ Partial Class FRM_Main
         '
         'PB_Bar_Left
         '
-        Me.PB_Bar_Left.Image = Global.ProjectResources.ProjectResources2.BarImage
+        Me.PB_Bar_Left.Image = Global.ProjectResources.Resources.BarImage
         Me.PB_Bar_Left.Location = New System.Drawing.Point(290, 221)
         Me.PB_Bar_Left.Name = "PB_Bar_Left"
         Me.PB_Bar_Left.Size = New System.Drawing.Size(200, 4)
@@ -270,7 +270,7 @@ Partial Class FRM_Main
         '
         'PB_Bar_Front
         '
-        Me.PB_Bar_Front.Image = Global.ProjectResources.ProjectResources2.BarImage
+        Me.PB_Bar_Front.Image = Global.ProjectResources.Resources.BarImage
         Me.PB_Bar_Front.Location = New System.Drawing.Point(41, 221)
         Me.PB_Bar_Front.Name = "PB_Bar_Front"
         Me.PB_Bar_Front.Size = New System.Drawing.Size(200, 4)
@@ -280,7 +280,7 @@ Partial Class FRM_Main
         '
         'PB_Front
         '
-        Me.PB_Front.Image = Global.ProjectResources.ProjectResources2.placeholder
+        Me.PB_Front.Image = Global.ProjectResources.Resources.placeholder
         Me.PB_Front.Location = New System.Drawing.Point(35, 21)
         Me.PB_Front.Name = "PB_Front"
         Me.PB_Front.Size = New System.Drawing.Size(211, 200)
@@ -390,7 +390,7 @@ Partial Class FRM_Main
         '
         'PB_Left
         '
-        Me.PB_Left.Image = Global.ProjectResources.ProjectResources2.placeholder
+        Me.PB_Left.Image = Global.ProjectResources.Resources.placeholder
         Me.PB_Left.Location = New System.Drawing.Point(284, 21)
         Me.PB_Left.Name = "PB_Left"
         Me.PB_Left.Size = New System.Drawing.Size(211, 200)
@@ -554,7 +554,7 @@ Partial Class FRM_Main
         '
         'PB_Front_Status
         '
-        Me.PB_Front_Status.Image = Global.ProjectResources.ProjectResources2.NoImage
+        Me.PB_Front_Status.Image = Global.ProjectResources.Resources.NoImage
         Me.PB_Front_Status.Location = New System.Drawing.Point(91, 221)
         Me.PB_Front_Status.Name = "PB_Front_Status"
         Me.PB_Front_Status.Size = New System.Drawing.Size(25, 25)
@@ -565,7 +565,7 @@ Partial Class FRM_Main
         '
         'PB_Left_Status
         '
-        Me.PB_Left_Status.Image = Global.ProjectResources.ProjectResources2.NoImage
+        Me.PB_Left_Status.Image = Global.ProjectResources.Resources.NoImage
         Me.PB_Left_Status.Location = New System.Drawing.Point(203, 221)
         Me.PB_Left_Status.Name = "PB_Left_Status"
         Me.PB_Left_Status.Size = New System.Drawing.Size(25, 25)
@@ -576,7 +576,7 @@ Partial Class FRM_Main
         '
         'PB_Right_Status
         '
-        Me.PB_Right_Status.Image = Global.ProjectResources.ProjectResources2.NoImage
+        Me.PB_Right_Status.Image = Global.ProjectResources.Resources.NoImage
         Me.PB_Right_Status.Location = New System.Drawing.Point(329, 221)
         Me.PB_Right_Status.Name = "PB_Right_Status"
         Me.PB_Right_Status.Size = New System.Drawing.Size(25, 25)
@@ -587,7 +587,7 @@ Partial Class FRM_Main
         '
         'PB_Up_Status
         '
-        Me.PB_Up_Status.Image = Global.ProjectResources.ProjectResources2.NoImage
+        Me.PB_Up_Status.Image = Global.ProjectResources.Resources.NoImage
         Me.PB_Up_Status.Location = New System.Drawing.Point(430, 221)
         Me.PB_Up_Status.Name = "PB_Up_Status"
         Me.PB_Up_Status.Size = New System.Drawing.Size(25, 25)
@@ -598,7 +598,7 @@ Partial Class FRM_Main
         '
         'PB_Back_Status
         '
-        Me.PB_Back_Status.Image = Global.ProjectResources.ProjectResources2.NoImage
+        Me.PB_Back_Status.Image = Global.ProjectResources.Resources.NoImage
         Me.PB_Back_Status.Location = New System.Drawing.Point(546, 221)
         Me.PB_Back_Status.Name = "PB_Back_Status"
         Me.PB_Back_Status.Size = New System.Drawing.Size(25, 25)
@@ -609,7 +609,7 @@ Partial Class FRM_Main
         '
         'PB_Down_Status
         '
-        Me.PB_Down_Status.Image = Global.ProjectResources.ProjectResources2.NoImage
+        Me.PB_Down_Status.Image = Global.ProjectResources.Resources.NoImage
         Me.PB_Down_Status.Location = New System.Drawing.Point(667, 221)
         Me.PB_Down_Status.Name = "PB_Down_Status"
         Me.PB_Down_Status.Size = New System.Drawing.Size(25, 25)

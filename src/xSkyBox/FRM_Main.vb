@@ -100,7 +100,7 @@ Public Class FRM_Main
                         PB_Front.Image = Image.FromFile(FilePath)
                         LBL_Front.Visible = True
                         PB_Front_Status.Visible = True
-                        PB_Front_Status.Image = ProjectResources2.OkImage
+                        PB_Front_Status.Image = Resources.OkImage
                         LBL_Front_Size.Visible = True
                         LBL_Front_Size.Text = PB_Front.Image.Width.ToString & " x " & PB_Front.Image.Height.ToString
 
@@ -111,7 +111,7 @@ Public Class FRM_Main
                         PB_Left.Image = Image.FromFile(FilePath)
                         LBL_Left.Visible = True
                         PB_Left_Status.Visible = True
-                        PB_Left_Status.Image = ProjectResources2.OkImage
+                        PB_Left_Status.Image = Resources.OkImage
                         LBL_Left_Size.Visible = True
                         LBL_Left_Size.Text = PB_Left.Image.Width.ToString & " x " & PB_Left.Image.Height.ToString
 
@@ -122,7 +122,7 @@ Public Class FRM_Main
                         PB_Back.Image = Image.FromFile(FilePath)
                         LBL_Back.Visible = True
                         PB_Back_Status.Visible = True
-                        PB_Back_Status.Image = ProjectResources2.OkImage
+                        PB_Back_Status.Image = Resources.OkImage
                         LBL_Back_Size.Visible = True
                         LBL_Back_Size.Text = PB_Back.Image.Width.ToString & " x " & PB_Back.Image.Height.ToString
 
@@ -133,7 +133,7 @@ Public Class FRM_Main
                         PB_Down.Image = Image.FromFile(FilePath)
                         LBL_Down.Visible = True
                         PB_Down_Status.Visible = True
-                        PB_Down_Status.Image = ProjectResources2.OkImage
+                        PB_Down_Status.Image = Resources.OkImage
                         LBL_Down_Size.Visible = True
                         LBL_Down_Size.Text = PB_Down.Image.Width.ToString & " x " & PB_Down.Image.Height.ToString
 
@@ -144,7 +144,7 @@ Public Class FRM_Main
                         PB_Right.Image = Image.FromFile(FilePath)
                         LBL_Right.Visible = True
                         PB_Right_Status.Visible = True
-                        PB_Right_Status.Image = ProjectResources2.OkImage
+                        PB_Right_Status.Image = Resources.OkImage
                         LBL_Right_Size.Visible = True
                         LBL_Right_Size.Text = PB_Right.Image.Width.ToString & " x " & PB_Right.Image.Height.ToString
 
@@ -155,7 +155,7 @@ Public Class FRM_Main
                         PB_Up.Image = Image.FromFile(FilePath)
                         LBL_Up.Visible = True
                         PB_Up_Status.Visible = True
-                        PB_Up_Status.Image = ProjectResources2.OkImage
+                        PB_Up_Status.Image = Resources.OkImage
                         LBL_Up_Size.Visible = True
                         LBL_Up_Size.Text = PB_Up.Image.Width.ToString & " x " & PB_Up.Image.Height.ToString
 
