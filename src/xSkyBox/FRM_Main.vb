@@ -873,12 +873,12 @@ Public Class FRM_Main
         Dim i_max = PBAR_Conversion.Maximum
 
         'Calculate the progress percentage by taking the current value of the progress bar and dividing it by it's maximum; multiplying by 100.
-        Dim i_integer As Integer = CInt((i_value / i_max) * 100).ToString
+        Dim i_percent As Integer = CInt((i_value / i_max) * 100)
 
         'Display the progress
         'Label will display as a percent complete conversion
         'Forcing Form Title to take the same string to display on the TASKBAR.
-        LBL_PleaseWait.Text = "Creating Skyboxes... Please Wait. " & (i_integer.ToString & "%")
+        LBL_PleaseWait.Text = "Creating Skyboxes... Please Wait. " & (i_percent.ToString & "%")
         ' Copying the label into the form title shows the progress on the taskbar too.
         Me.Text = "X3DSkyBox: " & LBL_PleaseWait.Text
 
