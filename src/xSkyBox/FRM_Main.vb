@@ -745,12 +745,12 @@ Public Class FRM_Main
 
         ' These paths have no extension; Options.OutputExtension is appended at each Write, so the
         ' names match the ones set in Create_SkyBox.
-        Dim str_Path_01 As String = Output_Path + SkyBox_Name + "_Fr"
-        Dim str_Path_02 As String = Output_Path + SkyBox_Name + "_Lf"
-        Dim str_Path_03 As String = Output_Path + SkyBox_Name + "_Bd"
-        Dim str_Path_04 As String = Output_Path + SkyBox_Name + "_Dn"
-        Dim str_Path_05 As String = Output_Path + SkyBox_Name + "_Rt"
-        Dim str_Path_06 As String = Output_Path + SkyBox_Name + "_Up"
+        Dim str_Path_Fr As String = Output_Path + SkyBox_Name + "_Fr"
+        Dim str_Path_Lf As String = Output_Path + SkyBox_Name + "_Lf"
+        Dim str_Path_Bd As String = Output_Path + SkyBox_Name + "_Bd"
+        Dim str_Path_Dn As String = Output_Path + SkyBox_Name + "_Dn"
+        Dim str_Path_Rt As String = Output_Path + SkyBox_Name + "_Rt"
+        Dim str_Path_Up As String = Output_Path + SkyBox_Name + "_Up"
 
         'Imagemagick needs to know the output format.
         Options.OutputFormat = MagickFormat.Pfm
@@ -771,7 +771,7 @@ Public Class FRM_Main
             ' The output path is the folder, the typed name, the face tag and Options.OutputExtension,
             ' e.g. "C:\Out" and "SkyBox" give "C:\Out\SkyBox_Fr.jpeg". The file is complete before
             ' the cancel check below, so a cancelled run leaves every face written so far on disk.
-            Img_Fr.Write(str_Path_01 + Options.OutputExtension)
+            Img_Fr.Write(str_Path_Fr + Options.OutputExtension)
             ' BGW_Progress_Changed reads neither argument and adds 10 to the bar per call, so each
             ' face counts the same.
             BGW.ReportProgress(267, 16)
@@ -786,7 +786,7 @@ Public Class FRM_Main
         End Using
         Using Img_Lf = New MagickImage(Options.LeftFacePath)
             Img_Lf.Format = Options.OutputFormat
-            Img_Lf.Write(str_Path_02 + Options.OutputExtension)
+            Img_Lf.Write(str_Path_Lf + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
@@ -798,7 +798,7 @@ Public Class FRM_Main
         End Using
         Using Img_Bd = New MagickImage(Options.BackFacePath)
             Img_Bd.Format = Options.OutputFormat
-            Img_Bd.Write(str_Path_03 + Options.OutputExtension)
+            Img_Bd.Write(str_Path_Bd + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
@@ -810,7 +810,7 @@ Public Class FRM_Main
         End Using
         Using Img_Dn = New MagickImage(Options.DownFacePath)
             Img_Dn.Format = Options.OutputFormat
-            Img_Dn.Write(str_Path_04 + Options.OutputExtension)
+            Img_Dn.Write(str_Path_Dn + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
@@ -822,7 +822,7 @@ Public Class FRM_Main
         End Using
         Using Img_Rt = New MagickImage(Options.RightFacePath)
             Img_Rt.Format = Options.OutputFormat
-            Img_Rt.Write(str_Path_05 + Options.OutputExtension)
+            Img_Rt.Write(str_Path_Rt + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
@@ -834,7 +834,7 @@ Public Class FRM_Main
         End Using
         Using Img_Up = New MagickImage(Options.UpFacePath)
             Img_Up.Format = Options.OutputFormat
-            Img_Up.Write(str_Path_06 + Options.OutputExtension)
+            Img_Up.Write(str_Path_Up + Options.OutputExtension)
             BGW.ReportProgress(267, 16)
 
             'Cancelation request.
